@@ -1,0 +1,21 @@
+Partial Class FrmNotes
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+       Private Sub InitializeComponent()
+        '
+        'FrmNotes
+        '
+        Me.Text = "Form1"
+
+    End Sub
+
+End Class

@@ -43,13 +43,14 @@ Public Class frmAbout
     '
     ' Assumes: None
     '
-    ' Effects: Shows the wait cursor while handling the click
-    '
+    ' Effects: Opens http://www.MitaRo.net in the system's web browser,
+    '          showing the wait cursor meanwhile
     '****************************************************
-    Private Sub pnlURL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pnlURL.Click
+    Private Sub pnlURL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pnlURL.Click, lblURL.Click
 
         Try
             Cursor.Current = Cursors.WaitCursor
+            Process.Start("http://www.MitaRo.net")
         Catch ex As Exception
             MessageBox.Show("Could not open web page!")
         Finally

@@ -32,6 +32,7 @@ Public Class frmItem
             Me.cboPart.SelectedIndex = Me.Item.Part
             Me.cboStoreSection.SelectedIndex = Me.Item.StoreSection
             Me.txtScopeID.Text = Me.Item.ScopeID
+            Me.TextBox1.Text = Me.Item.RichInk
         End If
 
     End Sub
@@ -59,6 +60,25 @@ Public Class frmItem
     End Sub
 
     ''' <summary>
+    ''' The Edit menu acts on the text box that has the focus, Scope ID or Notes.
+    ''' </summary>
+    Private Sub mitEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mitEditUndo.Click, mitEditCut.Click, mitEditCopy.Click, mitPaste.Click, mitClear.Click
+        Dim txt As TextBox = TryCast(Me.ActiveControl, TextBox)
+        If txt Is Nothing Then Exit Sub
+        If sender Is Me.mitEditUndo Then
+            txt.Undo()
+        ElseIf sender Is Me.mitEditCut Then
+            txt.Cut()
+        ElseIf sender Is Me.mitEditCopy Then
+            txt.Copy()
+        ElseIf sender Is Me.mitPaste Then
+            txt.Paste()
+        Else
+            txt.SelectedText = ""
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Closing is never cancelled: every close saves, then shows the parent that was hidden on
     ''' load.
     ''' </summary>
@@ -72,7 +92,7 @@ Public Class frmItem
         Me.Item.DefectScope = Me.cboDefectScope.SelectedIndex
         Me.Item.ScopeID = Me.txtScopeID.Text
         Me.Item.DefectType = Me.cboDefectType.SelectedIndex
-        Me.Item.RichInk = ""
+        Me.Item.RichInk = Me.TextBox1.Text
         Me.Item.Save()
 
         Cursor.Current = Cursors.Default

@@ -6,13 +6,21 @@ Public Class frmMain
     Public Shared ds As New DataSet
     Public Shared dataSource As String = "\Program Files\MitaRoNET\feedback.xml"
     Public Shared dataSchema As String = "\Program Files\MitaRoNET\feedback.xsd"
+    ' Set from Options; while it is empty, Synchronize posts to the web service's default address.
+    Public Shared xmlWebService As String
     Private m_PartLookup As New ArrayList
     Private m_StoreSectionLookup As New ArrayList
     Private m_DefectTypeLookup As New ArrayList
 
 
     Public Shared Sub Main()
-        Application.Run(New frmMain())
+        ' The splash shows while the main form loads its data, and closes once the form is built.
+        Dim splash As New frmSplash()
+        splash.Show()
+        Application.DoEvents()
+        Dim main As New frmMain()
+        splash.Close()
+        Application.Run(main)
     End Sub
 
 #Region " Add your code "
@@ -38,10 +46,10 @@ Public Class frmMain
             .Add("Furniture(D)")
             .Add("Floor Matt A")
             .Add("Carpet(B)")
-            .Add("Brake(Wheel)")
             .Add("Cooler(Water)")
-            .Add("Juice(A))")
+            .Add("Juice(A)")
             .Add("Drink(B)")
+            .Add("Food(C)")
             .Add("Snack(Pump)")
         End With
 
@@ -136,6 +144,7 @@ Public Class frmMain
         'Push data to web service using our active dataset
         System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
         feedbackWebService = New wsFeedback.feedback()
+        If xmlWebService <> "" Then feedbackWebService.Url = xmlWebService
         ' The whole shared dataset is sent, not only rows changed since the last sync.
         result = feedbackWebService.InsertFeedback(ds, user)
         System.Windows.Forms.Cursor.Current = Cursors.Default

@@ -11,6 +11,7 @@ Public Class frmOptions
         'This call is required by the Windows Form Designer.
         InitializeComponent()
         'Add any initialization after the InitializeComponent() call
+        If frmMain.xmlWebService <> "" Then Me.txtXMLWebService.Text = frmMain.xmlWebService
     End Sub
 
     Private Sub frmOptions_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -31,6 +32,7 @@ Public Class frmOptions
     End Sub
 
     Private Sub frmOptions_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        frmMain.xmlWebService = Me.txtXMLWebService.Text
         frmParent.Show()
     End Sub
 

@@ -108,8 +108,9 @@ Public Class InspectorTests
         main.mitDelete.PerformClick()
         Assert.Equal(1, main.lvwItems.Items.Count)
         Assert.Equal("b", main.lvwItems.Items(0).Text)
-        Assert.Equal("b", ReadRows()(0)("ID"))
-        Assert.Equal(1, ReadRows().Count)
+        Dim rows As DataRowCollection = ReadRows()
+        Assert.Equal(1, rows.Count)
+        Assert.Equal("b", rows(0)("ID"))
         main.Close()
     End Sub
 

@@ -101,11 +101,13 @@ Partial Class frmItem
             Me.cboDefectType.Items.Add("Critical")
             Me.cboDefectType.Location = New System.Drawing.Point(80, 104)
             Me.cboDefectType.Size = New System.Drawing.Size(144, 22)
+            Me.cboDefectType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
             Me.cboDefectScope.Items.Add("Batch")
             Me.cboDefectScope.Items.Add("Pallet")
             Me.cboDefectScope.Items.Add("Item")
             Me.cboDefectScope.Location = New System.Drawing.Point(80, 56)
             Me.cboDefectScope.Size = New System.Drawing.Size(152, 22)
+            Me.cboDefectScope.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
             Me.lblID.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular)
             Me.lblID.Location = New System.Drawing.Point(8, 83)
             Me.lblID.Size = New System.Drawing.Size(28, 16)
@@ -123,6 +125,7 @@ Partial Class frmItem
             Me.cboPart.Items.Add("Snack(Pump)")
             Me.cboPart.Location = New System.Drawing.Point(80, 32)
             Me.cboPart.Size = New System.Drawing.Size(152, 22)
+            Me.cboPart.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
             Me.cboStoreSection.Items.Add("Front Lobby")
             Me.cboStoreSection.Items.Add("Parking Lot")
             Me.cboStoreSection.Items.Add("Back Floor")
@@ -131,6 +134,7 @@ Partial Class frmItem
             Me.cboStoreSection.Items.Add("Mgr. Office")
             Me.cboStoreSection.Location = New System.Drawing.Point(80, 8)
             Me.cboStoreSection.Size = New System.Drawing.Size(152, 22)
+            Me.cboStoreSection.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
             Me.lblDefectType.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular)
             Me.lblDefectType.Location = New System.Drawing.Point(8, 107)
             Me.lblDefectType.Size = New System.Drawing.Size(76, 16)

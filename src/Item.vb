@@ -14,6 +14,8 @@ Public Class Item
     Private m_DefectType As Integer
     Private m_RichInk As String
     Private m_NewItem As Boolean
+    ' One generator for all items, so IDs made within the same clock tick still differ.
+    Private Shared m_Random As New Random
 
 
     Public Property NewItem() As Boolean
@@ -113,8 +115,10 @@ Public Class Item
         dr("RichInk") = m_RichInk
 
         ' The row is added only after all fields are filled, and only for new items, because an
-        ' existing row is edited in place.
+        ' existing row is edited in place. Once added, the item is no longer new, so a later Save
+        ' edits that row.
         If m_NewItem Then frmMain.ds.Tables("Feedback").Rows.Add(dr)
+        m_NewItem = False
         frmMain.ds.AcceptChanges()
 
         frmMain.ds.WriteXml(frmMain.dataSource) 'write to source file
@@ -165,8 +169,7 @@ Public Class Item
         ' The Guid(Byte()) constructor needs exactly 16 bytes.
         Dim bytes(15) As Byte
         'get some random bytes
-        Dim randomGuid As New Random
-        randomGuid.NextBytes(bytes)
+        m_Random.NextBytes(bytes)
         Dim guid As New Guid(bytes)
         Return guid
     End Function

@@ -128,12 +128,18 @@ Public Class frmMain
 
     Private Sub mitToolsSynchronize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mitToolsSynchronize.Click
 
-        Synchronize()
-        MsgBox("Feedback synchronized using XML Web Services!", CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Information, MsgBoxStyle), "Feedback Anyplace")
+        If Synchronize() Then
+            MsgBox("Feedback synchronized using XML Web Services!", CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Information, MsgBoxStyle), "Feedback Anyplace")
+        Else
+            MsgBox("Feedback could not be synchronized!", CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, MsgBoxStyle), "Feedback Anyplace")
+        End If
 
     End Sub
 
-    Private Sub Synchronize()
+    ''' <summary>
+    ''' Returns whether the web service stored the rows; an unreachable server counts as not stored.
+    ''' </summary>
+    Private Function Synchronize() As Boolean
         Dim feedbackWebService As wsFeedback.feedback
         Dim result As Boolean
         Dim user As String
@@ -146,10 +152,15 @@ Public Class frmMain
         feedbackWebService = New wsFeedback.feedback()
         If xmlWebService <> "" Then feedbackWebService.Url = xmlWebService
         ' The whole shared dataset is sent, not only rows changed since the last sync.
-        result = feedbackWebService.InsertFeedback(ds, user)
+        Try
+            result = feedbackWebService.InsertFeedback(ds, user)
+        Catch ex As System.Net.WebException
+            result = False
+        End Try
         System.Windows.Forms.Cursor.Current = Cursors.Default
+        Return result
 
-    End Sub
+    End Function
 
     Private Sub PopulateListview()
         Dim dataRow As DataRow

@@ -73,6 +73,8 @@ Public Class InspectorTests
                                  form.cboDefectType.SelectedIndex = 1
                                  form.TextBox1.Text = "leaking"
                              End Sub)
+        ' Saving the same item again edits its row.
+        item.Save()
         Dim rows As DataRowCollection = ReadRows()
         Assert.Equal(2, rows.Count)
         Assert.Equal(New Object() {item.ID, "4", "6", "2", "P-17", "1", "leaking"}, rows(1).ItemArray)
@@ -147,6 +149,29 @@ Public Class InspectorTests
                                    End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Runs the action and returns the text of the message box that it shows.
+    ''' </summary>
+    Private Shared Function MessageShownBy(ByVal action As Action) As String
+        Dim message As String = Nothing
+        ' The message box is modal: a timer reads its text and closes it.
+        Dim timer As New Timer()
+        timer.Interval = 200
+        AddHandler timer.Tick, Sub()
+                                   timer.Stop()
+                                   Dim box As Form = Application.OpenForms(Application.OpenForms.Count - 1)
+                                   message = CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
+                                   box.Close()
+                               End Sub
+        Try
+            timer.Start()
+            action()
+        Finally
+            timer.Dispose()
+        End Try
+        Return message
+    End Function
+
     <Fact>
     Public Sub SynchronizeSendsTheRowsToTheAddressSetInOptions()
         WriteData(New Object() {"a", 3, 7, 0, "S1", 2, ""}, New Object() {"b", 5, 9, 1, "S2", 3, "cracked"})
@@ -154,6 +179,14 @@ Public Class InspectorTests
         port.Start()
         Dim address As String = "http://localhost:" & CType(port.LocalEndpoint, Net.IPEndPoint).Port & "/feedback/feedback.asmx"
         port.Stop()
+        Dim main As New frmMain()
+        Dim options As New frmOptions(main)
+        options.Show()
+        options.txtXMLWebService.Text = address
+        options.Close()
+        Assert.Equal(address, New frmOptions(main).txtXMLWebService.Text)
+        ' Nothing listens at the address yet.
+        Assert.Equal("Feedback could not be synchronized!", MessageShownBy(AddressOf main.mitToolsSynchronize.PerformClick))
         Dim service As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "FeedbackService.exe") & """ " & address)
         service.WorkingDirectory = folder
         service.UseShellExecute = False
@@ -161,18 +194,16 @@ Public Class InspectorTests
         Dim standIn As Process = Process.Start(service)
         Try
             standIn.StandardOutput.ReadLine()
-            Dim main As New frmMain()
-            Dim options As New frmOptions(main)
-            options.Show()
-            options.txtXMLWebService.Text = address
-            options.Close()
-            Assert.Equal(address, New frmOptions(main).txtXMLWebService.Text)
-            GetType(frmMain).GetMethod("Synchronize", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, Nothing)
+            Assert.Equal("Feedback synchronized using XML Web Services!", MessageShownBy(AddressOf main.mitToolsSynchronize.PerformClick))
             Assert.Equal("InsertFeedback: user demouser, 2 rows stored", standIn.StandardOutput.ReadLine())
             Dim stored As New DataSet()
             stored.ReadXml(Path.Combine(folder, "demouser.xml"))
             Assert.Equal(2, stored.Tables("Feedback").Rows.Count)
             Assert.Equal(ReadRows()(1).ItemArray, stored.Tables("Feedback").Rows(1).ItemArray)
+            ' A folder where the service stores the rows makes it answer that it stored nothing.
+            File.Delete(Path.Combine(folder, "demouser.xml"))
+            Directory.CreateDirectory(Path.Combine(folder, "demouser.xml"))
+            Assert.Equal("Feedback could not be synchronized!", MessageShownBy(AddressOf main.mitToolsSynchronize.PerformClick))
         Finally
             standIn.Kill()
         End Try
@@ -184,24 +215,13 @@ Public Class InspectorTests
         Dim main As New frmMain()
         Dim about As New frmAbout(main)
         about.Show()
-        Dim message As String = Nothing
-        ' The message box is modal: a timer reads its text and closes it.
-        Dim timer As New Timer()
-        timer.Interval = 200
-        AddHandler timer.Tick, Sub()
-                                   timer.Stop()
-                                   Dim box As Form = Application.OpenForms(Application.OpenForms.Count - 1)
-                                   message = CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
-                                   box.Close()
-                               End Sub
+        Dim message As String
         ' With no program on the path, nothing can open the link.
         Dim path As String = Environment.GetEnvironmentVariable("PATH")
         Environment.SetEnvironmentVariable("PATH", folder)
         Try
-            timer.Start()
-            about.lblURL.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(about.lblURL, New Object() {EventArgs.Empty})
+            message = MessageShownBy(Sub() about.lblURL.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(about.lblURL, New Object() {EventArgs.Empty}))
         Finally
-            timer.Dispose()
             Environment.SetEnvironmentVariable("PATH", path)
         End Try
         Assert.Equal("Could not open web page!", message)

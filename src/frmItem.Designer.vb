@@ -7,7 +7,7 @@ Partial Class frmItem
 
     Friend WithEvents inpSIP As Microsoft.WindowsCE.Forms.InputPanel
     Friend WithEvents mnuBar As System.Windows.Forms.MainMenu
-    Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
+    Friend WithEvents mitEditSeparator As System.Windows.Forms.MenuItem
     Friend WithEvents mitEdit As System.Windows.Forms.MenuItem
     Friend WithEvents mitEditUndo As System.Windows.Forms.MenuItem
     Friend WithEvents mitClear As System.Windows.Forms.MenuItem
@@ -25,7 +25,7 @@ Partial Class frmItem
     Friend WithEvents lblHeading As System.Windows.Forms.Label
     Friend WithEvents pnlTab As System.Windows.Forms.Panel
     Friend WithEvents pnlHeading As System.Windows.Forms.Panel
-    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtNotes As System.Windows.Forms.TextBox
     Friend WithEvents lblStoreSection As System.Windows.Forms.Label
     Friend WithEvents cboStoreSection As System.Windows.Forms.ComboBox
     Friend WithEvents mitEditCut As System.Windows.Forms.MenuItem
@@ -36,7 +36,7 @@ Partial Class frmItem
             Me.mnuBar = New System.Windows.Forms.MainMenu
             Me.mitEdit = New System.Windows.Forms.MenuItem
             Me.mitEditUndo = New System.Windows.Forms.MenuItem
-            Me.MenuItem3 = New System.Windows.Forms.MenuItem
+            Me.mitEditSeparator = New System.Windows.Forms.MenuItem
             Me.mitEditCut = New System.Windows.Forms.MenuItem
             Me.mitEditCopy = New System.Windows.Forms.MenuItem
             Me.mitPaste = New System.Windows.Forms.MenuItem
@@ -56,18 +56,18 @@ Partial Class frmItem
             Me.lblStoreSection = New System.Windows.Forms.Label
             Me.txtScopeID = New System.Windows.Forms.TextBox
             Me.tabInk = New System.Windows.Forms.TabPage
-            Me.TextBox1 = New System.Windows.Forms.TextBox
+            Me.txtNotes = New System.Windows.Forms.TextBox
             Me.lblHeading = New System.Windows.Forms.Label
             Me.mnuBar.MenuItems.Add(Me.mitEdit)
             Me.mitEdit.MenuItems.Add(Me.mitEditUndo)
-            Me.mitEdit.MenuItems.Add(Me.MenuItem3)
+            Me.mitEdit.MenuItems.Add(Me.mitEditSeparator)
             Me.mitEdit.MenuItems.Add(Me.mitEditCut)
             Me.mitEdit.MenuItems.Add(Me.mitEditCopy)
             Me.mitEdit.MenuItems.Add(Me.mitPaste)
             Me.mitEdit.MenuItems.Add(Me.mitClear)
             Me.mitEdit.Text = "Edit"
             Me.mitEditUndo.Text = "Undo"
-            Me.MenuItem3.Text = "-"
+            Me.mitEditSeparator.Text = "-"
             Me.mitEditCut.Text = "Cut"
             Me.mitEditCopy.Text = "Copy"
             Me.mitPaste.Text = "Paste"
@@ -154,15 +154,15 @@ Partial Class frmItem
             Me.txtScopeID.Location = New System.Drawing.Point(80, 80)
             Me.txtScopeID.Size = New System.Drawing.Size(96, 22)
             Me.txtScopeID.Text = ""
-            Me.tabInk.Controls.Add(Me.TextBox1)
+            Me.tabInk.Controls.Add(Me.txtNotes)
             Me.tabInk.Location = New System.Drawing.Point(4, 4)
             Me.tabInk.Size = New System.Drawing.Size(232, 220)
             Me.tabInk.Text = "Notes"
-            Me.TextBox1.AcceptsReturn = True
-            Me.TextBox1.Location = New System.Drawing.Point(8, 8)
-            Me.TextBox1.Multiline = True
-            Me.TextBox1.Size = New System.Drawing.Size(216, 200)
-            Me.TextBox1.Text = ""
+            Me.txtNotes.AcceptsReturn = True
+            Me.txtNotes.Location = New System.Drawing.Point(8, 8)
+            Me.txtNotes.Multiline = True
+            Me.txtNotes.Size = New System.Drawing.Size(216, 200)
+            Me.txtNotes.Text = ""
             Me.lblHeading.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold)
             Me.lblHeading.ForeColor = System.Drawing.SystemColors.Highlight
             Me.lblHeading.Location = New System.Drawing.Point(8, 5)

@@ -32,7 +32,7 @@ Public Class frmItem
             Me.cboPart.SelectedIndex = Me.Item.Part
             Me.cboStoreSection.SelectedIndex = Me.Item.StoreSection
             Me.txtScopeID.Text = Me.Item.ScopeID
-            Me.TextBox1.Text = Me.Item.RichInk
+            Me.txtNotes.Text = Me.Item.RichInk
         End If
 
     End Sub
@@ -92,7 +92,7 @@ Public Class frmItem
         Me.Item.DefectScope = Me.cboDefectScope.SelectedIndex
         Me.Item.ScopeID = Me.txtScopeID.Text
         Me.Item.DefectType = Me.cboDefectType.SelectedIndex
-        Me.Item.RichInk = Me.TextBox1.Text
+        Me.Item.RichInk = Me.txtNotes.Text
         Me.Item.Save()
 
         Cursor.Current = Cursors.Default

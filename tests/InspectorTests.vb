@@ -71,7 +71,7 @@ Public Class InspectorTests
                                  form.cboDefectScope.SelectedIndex = 2
                                  form.txtScopeID.Text = "P-17"
                                  form.cboDefectType.SelectedIndex = 1
-                                 form.TextBox1.Text = "leaking"
+                                 form.txtNotes.Text = "leaking"
                              End Sub)
         ' Saving the same item again edits its row.
         item.Save()
@@ -92,9 +92,9 @@ Public Class InspectorTests
                                  Assert.Equal(1, form.cboDefectScope.SelectedIndex)
                                  Assert.Equal("S2", form.txtScopeID.Text)
                                  Assert.Equal(3, form.cboDefectType.SelectedIndex)
-                                 Assert.Equal("cracked", form.TextBox1.Text)
+                                 Assert.Equal("cracked", form.txtNotes.Text)
                                  form.cboPart.SelectedIndex = 0
-                                 form.TextBox1.Text = "fixed"
+                                 form.txtNotes.Text = "fixed"
                              End Sub)
         Dim rows As DataRowCollection = ReadRows()
         Assert.Equal(2, rows.Count)

@@ -170,8 +170,7 @@ Public Class Item
         Dim bytes(15) As Byte
         'get some random bytes
         m_Random.NextBytes(bytes)
-        Dim guid As New Guid(bytes)
-        Return guid
+        Return New Guid(bytes)
     End Function
 
 

@@ -129,9 +129,9 @@ Public Class frmMain
     Private Sub mitToolsSynchronize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mitToolsSynchronize.Click
 
         If Synchronize() Then
-            MsgBox("Feedback synchronized using XML Web Services!", CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Information, MsgBoxStyle), "Feedback Anyplace")
+            MsgBox("Feedback synchronized using XML Web Services!", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "Feedback Anyplace")
         Else
-            MsgBox("Feedback could not be synchronized!", CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, MsgBoxStyle), "Feedback Anyplace")
+            MsgBox("Feedback could not be synchronized!", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "Feedback Anyplace")
         End If
 
     End Sub
@@ -165,7 +165,6 @@ Public Class frmMain
     Private Sub PopulateListview()
         Dim dataRow As DataRow
         Dim newItem As ListViewItem
-        Dim item As New Item
 
         'First, delete the current list of items
         Me.lvwItems.Items.Clear()
